@@ -1,14 +1,17 @@
 #!/usr/bin/env bash
-# Builds the site and serves it on http://127.0.0.1:8080/ through nginx and fastcgi-mono-server4.
+# Builds the site and serves it on http://127.0.0.1:8080/ through nginx and fastcgi-mono-server4,
+# with the example opener of the dialog at /opener.html.
 #   bash site.sh start   serves until Ctrl-C
 #   bash site.sh test    serves, runs the tests against it, then stops what it started
 set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
 run=$(mktemp -d)
 
+(cd "$here" && npm ci --silent --no-audit --no-fund)
 dotnet build "$here/src/App.vbproj" -nologo -v quiet
 
 cat > "$run/nginx.conf" <<CONF
+user root;
 pid $run/nginx.pid;
 events {}
 http {
@@ -16,6 +19,10 @@ http {
     server {
         listen 127.0.0.1:8080;
         root $here/src;
+        location = /opener.html {
+            root $here/stubs;
+            default_type text/html;
+        }
         location / {
             include /etc/nginx/fastcgi_params;
             fastcgi_param PATH_INFO "";
