@@ -12,9 +12,9 @@ Public Class DialogTests
         Browser = New ChromeDriver(ChromeDriverService.CreateDefaultService("/usr/bin", "chromedriver"), Options)
         Wait = New WebDriverWait(Browser, TimeSpan.FromSeconds(20))
 
-        Browser.Navigate().GoToUrl("http://127.0.0.1:8080/logon.aspx")
+        Browser.Navigate().GoToUrl("http://127.0.0.1:8080/logon.aspx?ReturnUrl=/opener.html")
         Browser.FindElement(By.Name("UserID")).SendKeys("admin" & Keys.Enter)
-        Browser.Navigate().GoToUrl("http://127.0.0.1:8080/opener.html")
+        Wait.Until(Function(Driver) Driver.FindElements(By.Id("openDialog")).Count = 1)
         Browser.FindElement(By.Id("openDialog")).Click()
     End Sub
 
