@@ -45,8 +45,8 @@ Partial Class admin_useraccountpolicies_dashboardlayout
             ShowFavoritePasswordLists.Checked = False
 
             SearchPasswordsDock.DockZoneID = "Zone1"
-            FavoritePasswordsDock.DockZoneID = "Zone3"
-            RecentPasswordsDock.DockZoneID = "Zone2"
+            FavoritePasswordsDock.DockZoneID = "Zone2"
+            RecentPasswordsDock.DockZoneID = "Zone3"
             FavoritePasswordListsDock.DockZoneID = "Zone4"
         Else
 

@@ -38,7 +38,7 @@ Public Class DashboardLayoutTests
     Private Shared ReadOnly Moved As New Dictionary(Of String, String) From {
         {"SearchPasswordsDock", "Zone2"}, {"RecentPasswordsDock", "Zone1"}, {"FavoritePasswordsDock", "Zone4"}, {"FavoritePasswordListsDock", "Zone3"}}
 
-    Private Const DefaultLayout As String = "Zone1:SearchPasswords;Zone2:RecentPasswords;Zone3:FavoritePasswords;Zone4:FavoritePasswordLists|SearchPasswords,FavoritePasswords"
+    Private Const DefaultLayout As String = "Zone1:SearchPasswords;Zone2:FavoritePasswords;Zone3:RecentPasswords;Zone4:FavoritePasswordLists|SearchPasswords,FavoritePasswords"
 
     <Fact>
     Public Sub AdministratorFirstSeesTheDefaultLayoutAndTheSiteStyling()

@@ -35,12 +35,12 @@ Public Class DialogTests
     <Fact>
     Public Sub AcceptAndCloseHandsTheLayoutToTheOpenerAndCloses()
         Dialog()
-        Browser.FindElement(By.XPath("//select[@name='SearchPasswordsDock']/option[.='Zone2']")).Click()
+        Browser.FindElement(By.XPath("//select[@name='SearchPasswordsDock']/option[.='Zone3']")).Click()
         Browser.FindElement(By.XPath("//select[@name='RecentPasswordsDock']/option[.='Zone1']")).Click()
         Browser.FindElement(By.Id("ShowFavoritePasswords")).Click()
         Browser.FindElement(By.Id("SaveButton")).Click()
 
-        Assert.Equal("Zone1:Recent Passwords:False;Zone2:Search Passwords:True;Zone3:Favorite Passwords:False;Zone4:Favorite Password Lists:False", HandedBack())
+        Assert.Equal("Zone1:Recent Passwords:False;Zone2:Favorite Passwords:False;Zone3:Search Passwords:True;Zone4:Favorite Password Lists:False", HandedBack())
     End Sub
 
     <Fact>
