@@ -122,30 +122,30 @@ Partial Class admin_useraccountpolicies_dashboardlayout
         Dim ZoneValues3 As String() = Nothing
         Dim ZoneValues4 As String() = Nothing
 
-        If ZoneSettings.Length = "4" Then
+        If ZoneSettings.Length = 4 Then
             ZoneValues = ZoneSettings(0).Split(":")
-            If ZoneValues.Length <> "3" Then
+            If ZoneValues.Length <> 3 Then
                 Valid = False
             ElseIf Not (ZoneValues(0) = "Zone1") Or Not (ZoneValues(1) = "Search Passwords" Or ZoneValues(1) = "Favorite Passwords" Or ZoneValues(1) = "Recent Passwords" Or ZoneValues(1) = "Favorite Password Lists") Or Not (ZoneValues(2) = "True" Or ZoneValues(2) = "False") Then
                 Valid = False
             End If
 
             ZoneValues2 = ZoneSettings(1).Split(":")
-            If ZoneValues2.Length <> "3" Then
+            If ZoneValues2.Length <> 3 Then
                 Valid = False
             ElseIf Not (ZoneValues2(0) = "Zone2") Or Not (ZoneValues2(1) = "Search Passwords" Or ZoneValues2(1) = "Favorite Passwords" Or ZoneValues2(1) = "Recent Passwords" Or ZoneValues2(1) = "Favorite Password Lists") Or Not (ZoneValues2(2) = "True" Or ZoneValues2(2) = "False") Then
                 Valid = False
             End If
 
             ZoneValues3 = ZoneSettings(2).Split(":")
-            If ZoneValues3.Length <> "3" Then
+            If ZoneValues3.Length <> 3 Then
                 Valid = False
             ElseIf Not (ZoneValues3(0) = "Zone3") Or Not (ZoneValues3(1) = "Search Passwords" Or ZoneValues3(1) = "Favorite Passwords" Or ZoneValues3(1) = "Recent Passwords" Or ZoneValues3(1) = "Favorite Password Lists") Or Not (ZoneValues3(2) = "True" Or ZoneValues3(2) = "False") Then
                 Valid = False
             End If
 
             ZoneValues4 = ZoneSettings(3).Split(":")
-            If ZoneValues4.Length <> "3" Then
+            If ZoneValues4.Length <> 3 Then
                 Valid = False
             ElseIf Not (ZoneValues4(0) = "Zone4") Or Not (ZoneValues4(1) = "Search Passwords" Or ZoneValues4(1) = "Favorite Passwords" Or ZoneValues4(1) = "Recent Passwords" Or ZoneValues4(1) = "Favorite Password Lists") Or Not (ZoneValues4(2) = "True" Or ZoneValues4(2) = "False") Then
                 Valid = False
@@ -211,10 +211,10 @@ Partial Class admin_useraccountpolicies_dashboardlayout
     Function OneDockPerZone() As Boolean
         Dim Valid As Boolean = True
 
-        If Zone1.Docks.Count <> "1" Then Valid = False
-        If Zone2.Docks.Count <> "1" Then Valid = False
-        If Zone3.Docks.Count <> "1" Then Valid = False
-        If Zone4.Docks.Count <> "1" Then Valid = False
+        If Zone1.Docks.Count <> 1 Then Valid = False
+        If Zone2.Docks.Count <> 1 Then Valid = False
+        If Zone3.Docks.Count <> 1 Then Valid = False
+        If Zone4.Docks.Count <> 1 Then Valid = False
 
         Return Valid
     End Function
@@ -259,7 +259,7 @@ Partial Class admin_useraccountpolicies_dashboardlayout
             ' The same string goes to the client-side SaveAndClose script, which passes it back to
             ' the opening page.
             str = "SaveAndClose('" & DockPairs & "');"
-            ScriptManager.RegisterStartupScript(Me, [GetType](), "CloseWindow", str.ToString(), True)
+            ScriptManager.RegisterStartupScript(Me, [GetType](), "CloseWindow", str, True)
         Else
             RadAjaxManager1.Alert("You must only have one Panel per Zone before you can save any changes.")
         End If
