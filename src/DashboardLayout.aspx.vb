@@ -60,36 +60,36 @@ Partial Class admin_useraccountpolicies_dashboardlayout
                 Dim ZoneValues3 As String() = ZoneSettings(2).Split(":")
                 Dim ZoneValues4 As String() = ZoneSettings(3).Split(":")
 
-                Dim Zone1Name As String = ""
-                Dim Zone2Name As String = ""
-                Dim Zone3Name As String = ""
-                Dim Zone4Name As String = ""
-                Dim ZoneVisibility1 As Boolean = False
-                Dim ZoneVisibility2 As Boolean = False
-                Dim ZoneVisibility3 As Boolean = False
-                Dim ZoneVisibility4 As Boolean = False
+                Dim SearchPasswordsZone As String = ""
+                Dim FavoritePasswordsZone As String = ""
+                Dim RecentPasswordsZone As String = ""
+                Dim FavoritePasswordListsZone As String = ""
+                Dim SearchPasswordsVisible As Boolean = False
+                Dim FavoritePasswordsVisible As Boolean = False
+                Dim RecentPasswordsVisible As Boolean = False
+                Dim FavoritePasswordListsVisible As Boolean = False
 
-                Zone1Name = ExtractZoneName("Search Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
-                ZoneVisibility1 = ExtractZoneVisibility("Search Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
+                SearchPasswordsZone = ExtractZoneName("Search Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
+                SearchPasswordsVisible = ExtractZoneVisibility("Search Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
 
-                Zone2Name = ExtractZoneName("Favorite Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
-                ZoneVisibility2 = ExtractZoneVisibility("Favorite Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
+                FavoritePasswordsZone = ExtractZoneName("Favorite Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
+                FavoritePasswordsVisible = ExtractZoneVisibility("Favorite Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
 
-                Zone3Name = ExtractZoneName("Recent Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
-                ZoneVisibility3 = ExtractZoneVisibility("Recent Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
+                RecentPasswordsZone = ExtractZoneName("Recent Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
+                RecentPasswordsVisible = ExtractZoneVisibility("Recent Passwords", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
 
-                Zone4Name = ExtractZoneName("Favorite Password Lists", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
-                ZoneVisibility4 = ExtractZoneVisibility("Favorite Password Lists", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
+                FavoritePasswordListsZone = ExtractZoneName("Favorite Password Lists", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
+                FavoritePasswordListsVisible = ExtractZoneVisibility("Favorite Password Lists", ZoneValues, ZoneValues2, ZoneValues3, ZoneValues4)
 
-                ShowSearchPasswords.Checked = ZoneVisibility1
-                ShowFavoritePasswords.Checked = ZoneVisibility2
-                ShowRecentPasswords.Checked = ZoneVisibility3
-                ShowFavoritePasswordLists.Checked = ZoneVisibility4
+                ShowSearchPasswords.Checked = SearchPasswordsVisible
+                ShowFavoritePasswords.Checked = FavoritePasswordsVisible
+                ShowRecentPasswords.Checked = RecentPasswordsVisible
+                ShowFavoritePasswordLists.Checked = FavoritePasswordListsVisible
 
-                SearchPasswordsDock.DockZoneID = Zone1Name
-                FavoritePasswordsDock.DockZoneID = Zone2Name
-                RecentPasswordsDock.DockZoneID = Zone3Name
-                FavoritePasswordListsDock.DockZoneID = Zone4Name
+                SearchPasswordsDock.DockZoneID = SearchPasswordsZone
+                FavoritePasswordsDock.DockZoneID = FavoritePasswordsZone
+                RecentPasswordsDock.DockZoneID = RecentPasswordsZone
+                FavoritePasswordListsDock.DockZoneID = FavoritePasswordListsZone
             Else
                 ShowSearchPasswords.Checked = True
                 ShowFavoritePasswords.Checked = True
@@ -162,19 +162,19 @@ Partial Class admin_useraccountpolicies_dashboardlayout
     ''' Returns the zone whose entry holds this panel title, or "" when none does. If a title
     ''' appears twice, the later zone wins.
     ''' </summary>
-    Function ExtractZoneName(ByVal Zone As String, ByVal Zone1Data As String(), ByVal Zone2Data As String(), ByVal Zone3Data As String(), ByVal Zone4Data As String()) As String
+    Function ExtractZoneName(ByVal Title As String, ByVal Zone1Data As String(), ByVal Zone2Data As String(), ByVal Zone3Data As String(), ByVal Zone4Data As String()) As String
         Dim ZoneName As String = ""
 
-        If Zone1Data(1) = Zone Then
+        If Zone1Data(1) = Title Then
             ZoneName = "Zone1"
         End If
-        If Zone2Data(1) = Zone Then
+        If Zone2Data(1) = Title Then
             ZoneName = "Zone2"
         End If
-        If Zone3Data(1) = Zone Then
+        If Zone3Data(1) = Title Then
             ZoneName = "Zone3"
         End If
-        If Zone4Data(1) = Zone Then
+        If Zone4Data(1) = Title Then
             ZoneName = "Zone4"
         End If
 
@@ -185,23 +185,23 @@ Partial Class admin_useraccountpolicies_dashboardlayout
     ''' False when no entry holds this panel title. CBool is safe here only because validation
     ''' limited the value to "True" or "False".
     ''' </summary>
-    Function ExtractZoneVisibility(ByVal Zone As String, ByVal Zone1Data As String(), ByVal Zone2Data As String(), ByVal Zone3Data As String(), ByVal Zone4Data As String()) As Boolean
-        Dim Visibilty As Boolean = False
+    Function ExtractZoneVisibility(ByVal Title As String, ByVal Zone1Data As String(), ByVal Zone2Data As String(), ByVal Zone3Data As String(), ByVal Zone4Data As String()) As Boolean
+        Dim Visibility As Boolean = False
 
-        If Zone1Data(1) = Zone Then
-            Visibilty = CBool(Zone1Data(2))
+        If Zone1Data(1) = Title Then
+            Visibility = CBool(Zone1Data(2))
         End If
-        If Zone2Data(1) = Zone Then
-            Visibilty = CBool(Zone2Data(2))
+        If Zone2Data(1) = Title Then
+            Visibility = CBool(Zone2Data(2))
         End If
-        If Zone3Data(1) = Zone Then
-            Visibilty = CBool(Zone3Data(2))
+        If Zone3Data(1) = Title Then
+            Visibility = CBool(Zone3Data(2))
         End If
-        If Zone4Data(1) = Zone Then
-            Visibilty = CBool(Zone4Data(2))
+        If Zone4Data(1) = Title Then
+            Visibility = CBool(Zone4Data(2))
         End If
 
-        Return Visibilty
+        Return Visibility
     End Function
 
     ''' <summary>
@@ -222,23 +222,23 @@ Partial Class admin_useraccountpolicies_dashboardlayout
     ''' <summary>
     ''' Maps a dock title to its checkbox. An unrecognised title gives False.
     ''' </summary>
-    Function ExtractDockVisibility(ByVal Zone As String) As Boolean
-        Dim Visibilty As Boolean = False
+    Function ExtractDockVisibility(ByVal Title As String) As Boolean
+        Dim Visibility As Boolean = False
 
-        If Zone = "Search Passwords" Then
-            Visibilty = ShowSearchPasswords.Checked
+        If Title = "Search Passwords" Then
+            Visibility = ShowSearchPasswords.Checked
         End If
-        If Zone = "Favorite Passwords" Then
-            Visibilty = ShowFavoritePasswords.Checked
+        If Title = "Favorite Passwords" Then
+            Visibility = ShowFavoritePasswords.Checked
         End If
-        If Zone = "Recent Passwords" Then
-            Visibilty = ShowRecentPasswords.Checked
+        If Title = "Recent Passwords" Then
+            Visibility = ShowRecentPasswords.Checked
         End If
-        If Zone = "Favorite Password Lists" Then
-            Visibilty = ShowFavoritePasswordLists.Checked
+        If Title = "Favorite Password Lists" Then
+            Visibility = ShowFavoritePasswordLists.Checked
         End If
 
-        Return Visibilty
+        Return Visibility
     End Function
 
     Protected Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
